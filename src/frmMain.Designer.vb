@@ -1788,7 +1788,7 @@ Partial Class frmMain
     Private WithEvents imglIcons As System.Windows.Forms.ImageList
     Private WithEvents tsLang As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents tabTasks As System.Windows.Forms.TabPage
-    Private WithEvents lvTasks As System.Windows.Forms.ListView
+    Friend WithEvents lvTasks As System.Windows.Forms.ListView
     Private WithEvents chTask As System.Windows.Forms.ColumnHeader
     Private WithEvents cmdAddTask As System.Windows.Forms.Button
     Private WithEvents cmdRemoveTask As System.Windows.Forms.Button

@@ -47,3 +47,19 @@ Namespace My
 
     End Class
 End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global._7_ZIP_SFX_Maker.My.MySettings
+            Get
+                Return Global._7_ZIP_SFX_Maker.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
