@@ -596,6 +596,32 @@ Partial Public Class frmMain
 		lblExtractCancelText1.Text = txtExtractCancelText.Text
 	End Sub
 
+	Private Sub txtExtractDialogText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtExtractDialogText.TextChanged
+		lblExtractDialogText1.Text = txtExtractDialogText.Text
+	End Sub
+
+	Private Sub chkPromptShowSFXIcon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPromptShowSFXIcon.CheckedChanged
+		imgDialogIcon1.Visible = chkPromptShowSFXIcon.Checked
+		imgDialogIcon4.Visible = chkPromptShowSFXIcon.Checked
+		imgDialogIcon5.Visible = chkPromptShowSFXIcon.Checked
+	End Sub
+
+	Private Sub chkExtractPathShowIcon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkExtractPathShowIcon.CheckedChanged
+		imgDialogIcon2.Visible = chkExtractPathShowIcon.Checked
+	End Sub
+
+	Private Sub chkProgressShowIcon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkProgressShowIcon.CheckedChanged
+		imgDialogIcon3.Visible = chkProgressShowIcon.Checked
+	End Sub
+
+	Private Sub chkHideTitleIcon_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkHideTitleIcon.CheckedChanged
+		imgTitleIcon1.Visible = Not chkHideTitleIcon.Checked
+		imgTitleIcon2.Visible = Not chkHideTitleIcon.Checked
+		imgTitleIcon3.Visible = Not chkHideTitleIcon.Checked
+		imgTitleIcon4.Visible = Not chkHideTitleIcon.Checked
+		imgTitleIcon5.Visible = Not chkHideTitleIcon.Checked
+	End Sub
+
 	Private Sub cmdAbort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbort.Click
 		' Aborted is set before the kill. Kill throws if the process has already exited, and that
 		' exception is ignored.
@@ -609,7 +635,7 @@ Partial Public Class frmMain
 		End If
 	End Sub
 
-	Private Sub cmbProgressPercent_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbProgressPercent.SelectedIndexChanged
+	Private Sub cmbProgressPercent_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbProgressPercent.SelectedIndexChanged, txtExtractTitleText.TextChanged
 		' This previews where the percentage appears in the progress window title. Index 0, or no
 		' selection, puts it before the title text, 1 after it, and 2 leaves it out.
 		Select Case cmbProgressPercent.SelectedIndex
