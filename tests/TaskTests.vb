@@ -1,0 +1,128 @@
+Public Class TaskTests
+    Inherits ProgramTest
+
+    Private Const ShortcutTask As String = "Shortcut=""Du,{%%T\\app.exe},{},{},{},{App},{},{},{}"""
+    Private Const RunTask As String = "RunProgram=""\""%%T\\setup.exe\"" /s"""
+    Private Const DeleteTask As String = "Delete=""%%T\\temp"""
+    Private Const VariableTask As String = "SetEnvironment=""APP=C:\\App"""
+
+    ''' <summary>Add task: chooses the type in frmAddTask, then fills the editor that it opens.</summary>
+    Private Sub AddTask(ByVal type As RadioButton, ByVal editor As Form, ByVal fill As Action)
+        Answer(Forms.frmAddTask, Sub()
+                                     type.Checked = True
+                                     Forms.frmAddTask.cmdOK.PerformClick()
+                                 End Sub)
+        Answer(editor, Sub()
+                           fill()
+                           CType(editor.AcceptButton, Button).PerformClick()
+                       End Sub)
+        Main.tcMain.SelectedTab = Ctl(Of TabPage)(Main, "tabTasks")
+        Ctl(Of Button)(Main, "cmdAddTask").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub AddTaskAddsACheckedLineOfEachType()
+        Start()
+        AddTask(Forms.frmAddTask.optShortcut, Forms.frmShortcut, Sub()
+                                                                     Forms.frmShortcut.txtSource.Text = "%%T\app.exe"
+                                                                     Forms.frmShortcut.txtName.Text = "App"
+                                                                 End Sub)
+        AddTask(Forms.frmAddTask.optRunProgram, Forms.frmRun, Sub()
+                                                                  Forms.frmRun.txtProgram.Text = "%%T\setup.exe"
+                                                                  Forms.frmRun.txtArgs.Text = "/s"
+                                                              End Sub)
+        AddTask(Forms.frmAddTask.optDelete, Forms.frmDelete, Sub() Forms.frmDelete.txtDelete.Text = "%%T\temp")
+        AddTask(Forms.frmAddTask.optSetEnvVar, Forms.frmVariables, Sub()
+                                                                       Forms.frmVariables.txtVarName.Text = "APP"
+                                                                       Forms.frmVariables.txtVarValue.Text = "C:\App"
+                                                                   End Sub)
+
+        Assert.Equal({ShortcutTask, RunTask, DeleteTask, VariableTask}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.All(Main.lvTasks.Items.Cast(Of ListViewItem)(), Sub(i) Assert.True(i.Checked))
+    End Sub
+
+    ''' <summary>Double-clicks the task at index; the editor it opens is checked and edited by answer.</summary>
+    Private Sub EditTask(ByVal index As Integer, ByVal editor As Form, ByVal answer As Action)
+        Main.tcMain.SelectedTab = Ctl(Of TabPage)(Main, "tabTasks")
+        Main.lvTasks.SelectedItems.Clear()
+        Main.lvTasks.Items(index).Selected = True
+        Me.Answer(editor, Sub()
+                              answer()
+                              CType(editor.AcceptButton, Button).PerformClick()
+                          End Sub)
+        Raise(Main.lvTasks, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickEditsTheTaskInPlace()
+        Start()
+        For Each task As String In {ShortcutTask, "RunProgram=""nowait:hidcon:\""%%T\\setup.exe\"" /s""", DeleteTask, VariableTask}
+            Main.lvTasks.Items.Add(task)
+        Next
+
+        EditTask(0, Forms.frmShortcut, Sub()
+                                           Assert.Equal("%%T\app.exe", Forms.frmShortcut.txtSource.Text)
+                                           Assert.Equal("App", Forms.frmShortcut.txtName.Text)
+                                           Assert.True(Forms.frmShortcut.optDesktop.Checked)
+                                           Assert.True(Forms.frmShortcut.optUsersAll.Checked)
+                                           Forms.frmShortcut.optStartMenu.Checked = True
+                                           Forms.frmShortcut.optUsersCurrent.Checked = True
+                                       End Sub)
+        EditTask(1, Forms.frmRun, Sub()
+                                      Assert.Equal("%%T\setup.exe", Forms.frmRun.txtProgram.Text)
+                                      Assert.Equal("/s", Forms.frmRun.txtArgs.Text)
+                                      Assert.True(Forms.frmRun.chkNoWait.Checked)
+                                      Assert.True(Forms.frmRun.chkHideConsoleWindows.Checked)
+                                      Forms.frmRun.chkNoWait.Checked = False
+                                  End Sub)
+        EditTask(2, Forms.frmDelete, Sub()
+                                         Assert.Equal("%%T\temp", Forms.frmDelete.txtDelete.Text)
+                                         Forms.frmDelete.txtDelete.Text = "%%T\""old"""
+                                     End Sub)
+        EditTask(3, Forms.frmVariables, Sub()
+                                            Assert.Equal("APP", Forms.frmVariables.txtVarName.Text)
+                                            Assert.Equal("C:\App", Forms.frmVariables.txtVarValue.Text)
+                                            Forms.frmVariables.txtVarValue.Text = "D:\App"
+                                        End Sub)
+
+        Assert.Equal({"Shortcut=""S,{%%T\\app.exe},{},{},{},{App},{},{},{}""", "RunProgram=""hidcon:\""%%T\\setup.exe\"" /s""", "Delete=""%%T\\\""old\""""", "SetEnvironment=""APP=D:\\App"""},
+                     Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub RemoveClearDragAndVariablesMenu()
+        Start()
+        For Each task As String In {"A", "B", "C"}
+            Main.lvTasks.Items.Add(task).Checked = (task <> "B")
+        Next
+        Main.tcMain.SelectedTab = Ctl(Of TabPage)(Main, "tabTasks")
+        Application.DoEvents()
+
+        ' Dragging the selected C onto A moves it there.
+        Main.lvTasks.Items(2).Selected = True
+        Dim target As Point = Main.lvTasks.PointToScreen(Main.lvTasks.Items(0).Bounds.Location + New Size(2, 2))
+        Raise(Main.lvTasks, "OnDragDrop", New DragEventArgs(New DataObject(Main.lvTasks.SelectedItems), 0, target.X, target.Y, DragDropEffects.Move, DragDropEffects.Move))
+        Assert.Equal({"C", "A", "B"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.True(Main.lvTasks.Items(0).Checked)
+
+        Main.lvTasks.SelectedItems.Clear()
+        Main.lvTasks.Items(1).Selected = True
+        Ctl(Of Button)(Main, "cmdRemoveTask").PerformClick()
+        Assert.Equal({"C", "B"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Ctl(Of Button)(Main, "cmdClearTasks").PerformClick()
+        Assert.Equal(0, Main.lvTasks.Items.Count)
+
+        ' The variables menu of a text box puts its variable in place of the selection.
+        Main.tcMain.SelectedTab = Main.tabDialogs
+        Main.tabExtractPath.SelectedTab = Main.tabGeneral
+        Main.txtInstallPath.Text = "C:\x\y"
+        Main.txtInstallPath.Select(3, 1)
+        ' Mono sets the menu's SourceControl itself only on a right-click, so the test sets it as that does.
+        Main.cmVar.GetType().GetMethod("SetSourceControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.cmVar, {Main.txtInstallPath})
+        Main.cmVar.Show(Main.txtInstallPath, New Point(0, 0))
+        Main.cmVar.Items.Cast(Of ToolStripItem)().First(Function(i) CStr(i.Tag) = "%ProgramFiles%").PerformClick()
+        Main.cmVar.Close()
+        Assert.Equal("C:\%ProgramFiles%\y", Main.txtInstallPath.Text)
+    End Sub
+
+End Class
