@@ -497,6 +497,8 @@ Partial Public Class frmMain
 				lv.Items.Insert(DragItemIndex, Dupe)
 			Else
 				lv.Items.Insert(DragItemIndex, Dupe)
+				' Taking out an item from above the drop point moves that point up by one.
+				If DragItem.Index < DragItemIndex Then DragItemIndex -= 1
 				lv.Items.Remove(DragItem)
 			End If
 			' Later items go right after the previous one, keeping their selection order.

@@ -89,6 +89,15 @@ Public Class TaskTests
                      Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
     End Sub
 
+    Private Sub DragOnto(ByVal rows As Integer(), ByVal target As Integer)
+        Main.lvTasks.SelectedItems.Clear()
+        For Each row As Integer In rows
+            Main.lvTasks.Items(row).Selected = True
+        Next
+        Dim drop As Point = Main.lvTasks.PointToScreen(Main.lvTasks.Items(target).Bounds.Location + New Size(2, 2))
+        Raise(Main.lvTasks, "OnDragDrop", New DragEventArgs(New DataObject(Main.lvTasks.SelectedItems), 0, drop.X, drop.Y, DragDropEffects.Move, DragDropEffects.Move))
+    End Sub
+
     <Fact>
     Public Sub RemoveClearDragAndVariablesMenu()
         Start()
@@ -98,17 +107,19 @@ Public Class TaskTests
         Main.tcMain.SelectedTab = Ctl(Of TabPage)(Main, "tabTasks")
         Application.DoEvents()
 
-        ' Dragging the selected C onto A moves it there.
-        Main.lvTasks.Items(2).Selected = True
-        Dim target As Point = Main.lvTasks.PointToScreen(Main.lvTasks.Items(0).Bounds.Location + New Size(2, 2))
-        Raise(Main.lvTasks, "OnDragDrop", New DragEventArgs(New DataObject(Main.lvTasks.SelectedItems), 0, target.X, target.Y, DragDropEffects.Move, DragDropEffects.Move))
+        ' Dragging the selected C onto A moves it there; two rows dragged down stay together, in order.
+        DragOnto({2}, 0)
         Assert.Equal({"C", "A", "B"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
         Assert.True(Main.lvTasks.Items(0).Checked)
+        Main.lvTasks.Items.Add("D")
+        DragOnto({0, 1}, 3)
+        Assert.Equal({"B", "C", "A", "D"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
 
         Main.lvTasks.SelectedItems.Clear()
         Main.lvTasks.Items(1).Selected = True
+        Main.lvTasks.Items(2).Selected = True
         Ctl(Of Button)(Main, "cmdRemoveTask").PerformClick()
-        Assert.Equal({"C", "B"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.Equal({"B", "D"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
         Ctl(Of Button)(Main, "cmdClearTasks").PerformClick()
         Assert.Equal(0, Main.lvTasks.Items.Count)
 
