@@ -27,7 +27,7 @@ Public Class MakeSfxTests
         Assert.Contains("RunProgram=""setup.exe""" & vbCrLf, config)
         Assert.DoesNotContain("Delete=""old.txt""", config)
         Assert.Equal("pngCheck", Main.lvFiles.Items(0).ImageKey)
-        Assert.Contains("setup.txt", Run("7z", "l """ & sfx & """"))
+        Assert.Contains("setup.txt", _7_ZIP_SFX_Maker.modCommon.ExecuteAndCaptureConsoleOutput("7z", "l """ & sfx & """"))
     End Sub
 
     <Fact>

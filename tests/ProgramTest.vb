@@ -63,17 +63,8 @@ Public MustInherit Class ProgramTest
         Dim content As String = Path.Combine(TempDir, name & ".txt")
         File.WriteAllText(content, "content of " & name)
         Dim archive As String = Path.Combine(TempDir, name & ".7z")
-        Run("7z", "a -t7z """ & archive & """ """ & content & """")
+        _7_ZIP_SFX_Maker.modCommon.ExecuteAndCaptureConsoleOutput("7z", "a -t7z """ & archive & """ """ & content & """")
         Return archive
-    End Function
-
-    Protected Function Run(ByVal program As String, ByVal args As String) As String
-        Dim p As New Process()
-        p.StartInfo = New ProcessStartInfo(program, args) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        p.Start()
-        Dim output As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return output
     End Function
 
     ''' <summary>Closes the program: its forms are disposed, as at the end of a run.</summary>
