@@ -20,14 +20,13 @@ Public MustInherit Class ProgramTest
         Directory.CreateDirectory(TempDir)
     End Sub
 
-    Protected Function Start(ParamArray args As String()) As frmMain
+    Protected Sub Start(ParamArray args As String())
         Dim app = _7_ZIP_SFX_Maker.My.MyProject.Application
         GetType(ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(app, New ReadOnlyCollection(Of String)(args))
         Main = Forms.frmMain
         Main.Show()
         Application.DoEvents()
-        Return Main
-    End Function
+    End Sub
 
     ''' <summary>A control, component or field that the form declares Private.</summary>
     Protected Function Ctl(Of T)(ByVal form As Object, ByVal name As String) As T

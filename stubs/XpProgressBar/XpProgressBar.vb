@@ -1,9 +1,7 @@
 ' Stand-in for the XpProgressBar control (Framework.Controls), outside code that no package
 ' registry serves. It holds just the members frmMain sets or reads and paints a gradient bar for
 ' Position, with the text drawn over it.
-Imports System.Drawing
 Imports System.Drawing.Drawing2D
-Imports System.Windows.Forms
 
 Namespace Controls
 
