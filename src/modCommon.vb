@@ -610,9 +610,8 @@ Module modCommon
         Dim new_node As XmlNode = doc.CreateElement(new_name)
         parent.AppendChild(new_node)
         If new_value IsNot Nothing Then
-            ' InnerXml parses the value as markup. Text such as "a & b" throws XmlException, and
-            ' "<x/>" becomes a child element.
-            new_node.InnerXml = new_value
+            ' The value is stored as text, so "&" and "<" are escaped rather than parsed as markup.
+            new_node.InnerText = new_value
         End If
         Return new_node
     End Function

@@ -14,7 +14,7 @@ Public Class SettingsTests
         Main.cmbOverwriteMode.SelectedIndex = If(first, 2, 1)
         Main.cmbProgressPercent.SelectedIndex = If(first, 2, 1)
         For Each box As TextBox In {Main.txtBegin, Main.txtCancel, Main.txtFinishMessage, Main.txtTitle, Main.txtExtractPathText, Main.txtExtractCancelText, Main.txtExtractDialogText, Main.txtExtractTitleText}
-            box.Text = box.Name & " " & s
+            box.Text = box.Name & " & <" & s & ">"
         Next
         If first Then Main.SelectIcon(icon) Else Main.SelectDefaultIcon()
         Main.lvTasks.Items.Clear()
