@@ -20,6 +20,8 @@ Module modMain
     ''' LangDict IDs 1900 to 1912 and are blank when an ID is missing.
     ''' </summary>
     Public Sub addMenuItems(ByVal ParentMenu As ContextMenuStrip, ByVal TextBox As TextBox)
+        ' Mono gives a text box its own old-style menu, which a right-click shows instead of ParentMenu.
+        TextBox.ContextMenu = Nothing
         Dim NewItem As ToolStripItem
         NewItem = ParentMenu.Items.Add(modMain.GetLangString("1900"))
         NewItem.Tag = ""

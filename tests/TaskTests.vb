@@ -128,9 +128,13 @@ Public Class TaskTests
         Main.tabExtractPath.SelectedTab = Main.tabGeneral
         Main.txtInstallPath.Text = "C:\x\y"
         Main.txtInstallPath.Select(3, 1)
-        ' Mono sets the menu's SourceControl itself only on a right-click, so the test sets it as that does.
-        Main.cmVar.GetType().GetMethod("SetSourceControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.cmVar, {Main.txtInstallPath})
-        Main.cmVar.Show(Main.txtInstallPath, New Point(0, 0))
+        ' A right-click reaches the box as WM_CONTEXTMENU, at screen point (-1, -1) here.
+        Dim rightClick As Message = Message.Create(Main.txtInstallPath.Handle, &H7B, Main.txtInstallPath.Handle, New IntPtr(-1))
+        ' The box's own menu would run its own message loop; this ends it, so the test fails instead of waiting.
+        Main.BeginInvoke(Sub() If Not Main.cmVar.Visible Then Application.ExitThread())
+        GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.txtInstallPath, {rightClick})
+        Application.DoEvents()
+        Assert.True(Main.cmVar.Visible)
         Main.cmVar.Items.Cast(Of ToolStripItem)().First(Function(i) CStr(i.Tag) = "%ProgramFiles%").PerformClick()
         Main.cmVar.Close()
         Assert.Equal("C:\%ProgramFiles%\y", Main.txtInstallPath.Text)
