@@ -6,6 +6,11 @@ Public Class TaskTests
     Private Const DeleteTask As String = "Delete=""%%T\\temp"""
     Private Const VariableTask As String = "SetEnvironment=""APP=C:\\App"""
 
+    ''' <summary>The task lines as the list shows them, in order.</summary>
+    Private Function TaskLines() As String()
+        Return Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray()
+    End Function
+
     ''' <summary>Add task: chooses the type in frmAddTask, then fills the editor that it opens.</summary>
     Private Sub AddTask(ByVal type As RadioButton, ByVal editor As Form, ByVal fill As Action)
         Answer(Forms.frmAddTask, Sub()
@@ -37,7 +42,7 @@ Public Class TaskTests
                                                                        Forms.frmVariables.txtVarValue.Text = "C:\App"
                                                                    End Sub)
 
-        Assert.Equal({ShortcutTask, RunTask, DeleteTask, VariableTask}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.Equal({ShortcutTask, RunTask, DeleteTask, VariableTask}, TaskLines())
         Assert.All(Main.lvTasks.Items.Cast(Of ListViewItem)(), Sub(i) Assert.True(i.Checked))
     End Sub
 
@@ -85,8 +90,7 @@ Public Class TaskTests
                                             Forms.frmVariables.txtVarValue.Text = "D:\App"
                                         End Sub)
 
-        Assert.Equal({"Shortcut=""S,{%%T\\app.exe},{},{},{},{App},{},{},{}""", "RunProgram=""hidcon:\""%%T\\setup.exe\"" /s""", "Delete=""%%T\\\""old\""""", "SetEnvironment=""APP=D:\\App"""},
-                     Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.Equal({"Shortcut=""S,{%%T\\app.exe},{},{},{},{App},{},{},{}""", "RunProgram=""hidcon:\""%%T\\setup.exe\"" /s""", "Delete=""%%T\\\""old\""""", "SetEnvironment=""APP=D:\\App"""}, TaskLines())
     End Sub
 
     Private Sub DragOnto(ByVal rows As Integer(), ByVal target As Integer)
@@ -109,17 +113,17 @@ Public Class TaskTests
 
         ' Dragging the selected C onto A moves it there; two rows dragged down stay together, in order.
         DragOnto({2}, 0)
-        Assert.Equal({"C", "A", "B"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.Equal({"C", "A", "B"}, TaskLines())
         Assert.True(Main.lvTasks.Items(0).Checked)
         Main.lvTasks.Items.Add("D")
         DragOnto({0, 1}, 3)
-        Assert.Equal({"B", "C", "A", "D"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.Equal({"B", "C", "A", "D"}, TaskLines())
 
         Main.lvTasks.SelectedItems.Clear()
         Main.lvTasks.Items(1).Selected = True
         Main.lvTasks.Items(2).Selected = True
         Ctl(Of Button)(Main, "cmdRemoveTask").PerformClick()
-        Assert.Equal({"B", "D"}, Main.lvTasks.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text).ToArray())
+        Assert.Equal({"B", "D"}, TaskLines())
         Ctl(Of Button)(Main, "cmdClearTasks").PerformClick()
         Assert.Equal(0, Main.lvTasks.Items.Count)
 
