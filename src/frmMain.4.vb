@@ -287,8 +287,8 @@ Partial Public Class frmMain
 		Dim prgCompressed As Long = 0
 		Dim prgTotalSize As Long = 0
 
-		' Read process output
-		While Not proc.HasExited
+		' Read process output, including lines still buffered after the process has exited
+		While Not proc.HasExited OrElse Not proc.StandardOutput.EndOfStream
 
 			' Abort cmd
 			If Aborted Then
@@ -305,8 +305,8 @@ Partial Public Class frmMain
 
 					' Try to parse out the progress information and set the progress bar
 					Try
-						prgCompressed = CInt(prgLine.Split(" "c)(0).Split("/"c)(0))
-						prgTotalSize = CInt(prgLine.Split(" "c)(0).Split("/"c)(1))
+						prgCompressed = CLng(prgLine.Split(" "c)(0).Split("/"c)(0))
+						prgTotalSize = CLng(prgLine.Split(" "c)(0).Split("/"c)(1))
 						' The first token has the form "done/total", e.g. "512/2048" gives
 						' Floor(0.25 * 100) = 25. A zero total or a non-numeric token throws,
 						' which is caught below.
@@ -336,6 +336,7 @@ Partial Public Class frmMain
 		cmdAbort.Enabled = False
 
 		' done
+		proc.Close()
 		proc = Nothing
 
 	End Sub
