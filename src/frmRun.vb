@@ -31,8 +31,8 @@ Public Class frmRun
                 chkHideConsoleWindows.Checked = False
             End If
 
-            ' Arguments are kept only when exactly one quote-space splits the line.
-            parts = Split(t, """ ")
+            ' The first quote-space ends the program; everything after it is the arguments.
+            parts = Split(t, """ ", 2)
             If parts(0).Trim <> "" Then
                 txtProgram.Text = parts(0).Replace("""", "").Trim
             Else

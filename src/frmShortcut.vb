@@ -25,7 +25,8 @@ Public Class frmShortcut
             ' Fields are read by position, so this order must match the order written in
             ' cmdOK_Click: location, source, arguments, folder, description, name, working
             ' directory, icon file, icon index.
-            Dim field As String() = Split(ShortcutString, ",")
+            ' Every field after the first is in braces, so a comma inside a field does not split it.
+            Dim field As String() = Split(ShortcutString, ",{")
             ' The first field is one location letter plus "u" when the shortcut is for all users.
             Select Case field(0).Replace("u", "")
                 Case "P"

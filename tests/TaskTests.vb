@@ -91,6 +91,17 @@ Public Class TaskTests
                                         End Sub)
 
         Assert.Equal({"Shortcut=""S,{%%T\\app.exe},{},{},{},{App},{},{},{}""", "RunProgram=""hidcon:\""%%T\\setup.exe\"" /s""", "Delete=""%%T\\\""old\""""", "SetEnvironment=""APP=D:\\App"""}, TaskLines())
+
+        ' Two quoted arguments, and shortcut fields that hold commas, come back whole and are saved unchanged.
+        Dim run As String = "RunProgram=""\""%%T\\copy.exe\"" \""a b.txt\"" \""c.txt\"""""
+        Dim shortcut As String = "Shortcut=""Du,{%%T\\app.exe},{-x,y},{},{Tools, extra},{App, Pro},{},{},{}"""
+        Main.lvTasks.Items.Add(run)
+        Main.lvTasks.Items.Add(shortcut)
+        Dim shown As String = ""
+        EditTask(4, Forms.frmRun, Sub() shown = Forms.frmRun.txtArgs.Text)
+        EditTask(5, Forms.frmShortcut, Sub() shown &= "|" & Forms.frmShortcut.txtArgs.Text & "|" & Forms.frmShortcut.txtDescription.Text & "|" & Forms.frmShortcut.txtName.Text)
+        Assert.Equal("""a b.txt"" ""c.txt""|-x,y|Tools, extra|App, Pro", shown)
+        Assert.Equal({run, shortcut}, TaskLines().Skip(4))
     End Sub
 
     Private Sub DragOnto(ByVal rows As Integer(), ByVal target As Integer)
