@@ -630,8 +630,8 @@ Module modCommon
 
     Public Function AttributeValue(ByVal parent As XmlNode, ByVal attribute_name As String, _
                                    ByVal default_value As String) As String
-        Dim val As String = parent.Attributes.GetNamedItem(attribute_name).Value
-        ' The attribute must be present. Only an empty value falls back to default_value.
+        Dim val As String = parent.Attributes.GetNamedItem(attribute_name)?.Value
+        ' A missing attribute or an empty value falls back to default_value.
         If val = "" Then Return default_value Else Return val
     End Function
 

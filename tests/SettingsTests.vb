@@ -59,6 +59,13 @@ Public Class SettingsTests
         Assert.NotEqual(saved, Settings())
         Main.LoadXMLFile(settingsFile)
         Assert.Equal(saved, Settings())
+
+        ' Attributes that a file leaves out take their defaults.
+        File.WriteAllText(settingsFile, "<Settings><General><ExtractMode>Custom</ExtractMode><MessageBegin>Hi</MessageBegin></General></Settings>")
+        Main.LoadXMLFile(settingsFile)
+        Assert.Equal("C:\New Folder", Main.txtInstallPath.Text)
+        Assert.True(Main.chkAllowPathEdit.Checked)
+        Assert.False(Main.chkBegin.Checked)
     End Sub
 
     <Fact>
