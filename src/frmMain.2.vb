@@ -44,7 +44,7 @@ Partial Public Class frmMain
         modMain.LangDict.Clear()
 
         ' get each line as individual string and split it at equalsign, read array values into language dictionary entry
-        Dim lang() As String = Split(LangFileText, vbCrLf)
+        Dim lang() As String = Split(LangFileText, vbLf)
         For Each line As String In lang
 
             If (line.Trim <> "") Then ' ignore empty lines
