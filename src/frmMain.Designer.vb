@@ -934,7 +934,7 @@ Partial Class frmMain
         '
         Me.cmbProgressPercent.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbProgressPercent.FormattingEnabled = True
-        Me.cmbProgressPercent.Items.AddRange(New Object() {"OverwriteOld", "OverwriteAll", "NoOverwrite"})
+        Me.cmbProgressPercent.Items.AddRange(New Object() {"Before the title", "After the title", "None"})
         Me.cmbProgressPercent.Location = New System.Drawing.Point(70, 78)
         Me.cmbProgressPercent.Name = "cmbProgressPercent"
         Me.cmbProgressPercent.Size = New System.Drawing.Size(138, 21)
