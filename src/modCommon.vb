@@ -318,7 +318,8 @@ Module modCommon
 
         Proc.WaitForExit()
         ' Result blocks until the stream reaches its end, so all output is returned.
-        Return OutputReader.Result
+        ExecuteAndCaptureConsoleOutput = OutputReader.Result
+        Proc.Dispose()
     End Function
 
     Public Function ExecuteAndCaptureConsoleError(ByVal FileName As String, ByVal Arguments As String) As String
@@ -339,7 +340,8 @@ Module modCommon
         Loop While Not Proc.HasExited
 
         Proc.WaitForExit()
-        Return ErrorReader.Result
+        ExecuteAndCaptureConsoleError = ErrorReader.Result
+        Proc.Dispose()
     End Function
 
     ''' <summary>
@@ -356,13 +358,13 @@ Module modCommon
         Do
             Application.DoEvents()
         Loop While Not (Proc.HasExited)
+        Proc.Dispose()
     End Sub
 
     Public Sub WasteTime(ByVal X As Double)
-        Dim P, Y As Double
-        P = Microsoft.VisualBasic.DateAndTime.Timer
-        Y = P + X
-        Do Until Microsoft.VisualBasic.DateAndTime.Timer >= Y
+        ' A stopwatch, unlike Timer, does not go back to zero at midnight.
+        Dim Watch As Stopwatch = Stopwatch.StartNew()
+        Do Until Watch.Elapsed.TotalSeconds >= X
             Application.DoEvents()
             ' X is in seconds. Polling every 100 ms means the wait can overshoot by about that
             ' much plus the time spent in DoEvents.
