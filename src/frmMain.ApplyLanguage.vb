@@ -50,7 +50,7 @@ Partial Public Class frmMain
         ReplaceString("1109", miQuickLoad)
 
         'Applying language to the extract path tab inside general
-        ReplaceString("1300", TabPage3)
+        ReplaceString("1300", tabExtractPath)
         ReplaceString("1300", lblExtractPath)
 
         ReplaceString("1301", chkTemporaryFolder)

@@ -37,7 +37,7 @@ Partial Class frmMain
         Me.cmdFilesRemove = New System.Windows.Forms.Button
         Me.cmdFilesClear = New System.Windows.Forms.Button
         Me.tabDialogs = New System.Windows.Forms.TabPage
-        Me.tabExtractPath = New System.Windows.Forms.TabControl
+        Me.tcDialogs = New System.Windows.Forms.TabControl
         Me.tabGeneral = New System.Windows.Forms.TabPage
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.chkPromptShowSFXIcon = New System.Windows.Forms.CheckBox
@@ -61,7 +61,7 @@ Partial Class frmMain
         Me.imgBegin = New System.Windows.Forms.PictureBox
         Me.chkBegin = New System.Windows.Forms.CheckBox
         Me.txtBegin = New System.Windows.Forms.TextBox
-        Me.TabPage3 = New System.Windows.Forms.TabPage
+        Me.tabExtractPath = New System.Windows.Forms.TabPage
         Me.imgDialogIcon2 = New System.Windows.Forms.PictureBox
         Me.lblExtractPathText1 = New System.Windows.Forms.Label
         Me.lblInstallPath = New System.Windows.Forms.Label
@@ -154,14 +154,14 @@ Partial Class frmMain
         Me.tcMain.SuspendLayout()
         Me.tabFiles.SuspendLayout()
         Me.tabDialogs.SuspendLayout()
-        Me.tabExtractPath.SuspendLayout()
+        Me.tcDialogs.SuspendLayout()
         Me.tabGeneral.SuspendLayout()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.tabBeginPrompt.SuspendLayout()
         CType(Me.imgDialogIcon1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.imgTitleIcon1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.imgBegin, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.TabPage3.SuspendLayout()
+        Me.tabExtractPath.SuspendLayout()
         CType(Me.imgDialogIcon2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.imgTitleIcon2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TableLayoutPanel2.SuspendLayout()
@@ -367,7 +367,7 @@ Partial Class frmMain
         '
         'tabDialogs
         '
-        Me.tabDialogs.Controls.Add(Me.tabExtractPath)
+        Me.tabDialogs.Controls.Add(Me.tcDialogs)
         Me.tabDialogs.Location = New System.Drawing.Point(4, 22)
         Me.tabDialogs.Name = "tabDialogs"
         Me.tabDialogs.Padding = New System.Windows.Forms.Padding(3)
@@ -376,20 +376,20 @@ Partial Class frmMain
         Me.tabDialogs.Text = "对话框"
         Me.tabDialogs.UseVisualStyleBackColor = True
         '
-        'tabExtractPath
+        'tcDialogs
         '
-        Me.tabExtractPath.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
-        Me.tabExtractPath.Controls.Add(Me.tabGeneral)
-        Me.tabExtractPath.Controls.Add(Me.tabBeginPrompt)
-        Me.tabExtractPath.Controls.Add(Me.TabPage3)
-        Me.tabExtractPath.Controls.Add(Me.tabProgress)
-        Me.tabExtractPath.Controls.Add(Me.tabFinishPrompt)
-        Me.tabExtractPath.Controls.Add(Me.tabCancelPrompt)
-        Me.tabExtractPath.Location = New System.Drawing.Point(6, 6)
-        Me.tabExtractPath.Name = "tabExtractPath"
-        Me.tabExtractPath.SelectedIndex = 0
-        Me.tabExtractPath.Size = New System.Drawing.Size(504, 328)
-        Me.tabExtractPath.TabIndex = 92
+        Me.tcDialogs.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
+        Me.tcDialogs.Controls.Add(Me.tabGeneral)
+        Me.tcDialogs.Controls.Add(Me.tabBeginPrompt)
+        Me.tcDialogs.Controls.Add(Me.tabExtractPath)
+        Me.tcDialogs.Controls.Add(Me.tabProgress)
+        Me.tcDialogs.Controls.Add(Me.tabFinishPrompt)
+        Me.tcDialogs.Controls.Add(Me.tabCancelPrompt)
+        Me.tcDialogs.Location = New System.Drawing.Point(6, 6)
+        Me.tcDialogs.Name = "tcDialogs"
+        Me.tcDialogs.SelectedIndex = 0
+        Me.tcDialogs.Size = New System.Drawing.Size(504, 328)
+        Me.tcDialogs.TabIndex = 92
         '
         'tabGeneral
         '
@@ -666,22 +666,22 @@ Partial Class frmMain
         Me.txtBegin.TabIndex = 4
         Me.txtBegin.Text = "Start extraction ?"
         '
-        'TabPage3
+        'tabExtractPath
         '
-        Me.TabPage3.Controls.Add(Me.imgDialogIcon2)
-        Me.TabPage3.Controls.Add(Me.lblExtractPathText1)
-        Me.TabPage3.Controls.Add(Me.lblInstallPath)
-        Me.TabPage3.Controls.Add(Me.lblTitle2)
-        Me.TabPage3.Controls.Add(Me.imgTitleIcon2)
-        Me.TabPage3.Controls.Add(Me.TableLayoutPanel2)
-        Me.TabPage3.Controls.Add(Me.PictureBox2)
-        Me.TabPage3.Location = New System.Drawing.Point(4, 22)
-        Me.TabPage3.Name = "TabPage3"
-        Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
-        Me.TabPage3.Size = New System.Drawing.Size(496, 302)
-        Me.TabPage3.TabIndex = 2
-        Me.TabPage3.Text = "解压路径"
-        Me.TabPage3.UseVisualStyleBackColor = True
+        Me.tabExtractPath.Controls.Add(Me.imgDialogIcon2)
+        Me.tabExtractPath.Controls.Add(Me.lblExtractPathText1)
+        Me.tabExtractPath.Controls.Add(Me.lblInstallPath)
+        Me.tabExtractPath.Controls.Add(Me.lblTitle2)
+        Me.tabExtractPath.Controls.Add(Me.imgTitleIcon2)
+        Me.tabExtractPath.Controls.Add(Me.TableLayoutPanel2)
+        Me.tabExtractPath.Controls.Add(Me.PictureBox2)
+        Me.tabExtractPath.Location = New System.Drawing.Point(4, 22)
+        Me.tabExtractPath.Name = "tabExtractPath"
+        Me.tabExtractPath.Padding = New System.Windows.Forms.Padding(3)
+        Me.tabExtractPath.Size = New System.Drawing.Size(496, 302)
+        Me.tabExtractPath.TabIndex = 2
+        Me.tabExtractPath.Text = "解压路径"
+        Me.tabExtractPath.UseVisualStyleBackColor = True
         '
         'imgDialogIcon2
         '
@@ -1632,7 +1632,7 @@ Partial Class frmMain
         Me.tcMain.ResumeLayout(False)
         Me.tabFiles.ResumeLayout(False)
         Me.tabDialogs.ResumeLayout(False)
-        Me.tabExtractPath.ResumeLayout(False)
+        Me.tcDialogs.ResumeLayout(False)
         Me.tabGeneral.ResumeLayout(False)
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.TableLayoutPanel1.PerformLayout()
@@ -1641,7 +1641,7 @@ Partial Class frmMain
         CType(Me.imgDialogIcon1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgTitleIcon1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgBegin, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.TabPage3.ResumeLayout(False)
+        Me.tabExtractPath.ResumeLayout(False)
         CType(Me.imgDialogIcon2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgTitleIcon2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TableLayoutPanel2.ResumeLayout(False)
@@ -1691,7 +1691,7 @@ Partial Class frmMain
     Friend WithEvents prgMain As Framework.Controls.XpProgressBar
     Friend WithEvents imgl48 As System.Windows.Forms.ImageList
     Friend WithEvents tabDialogs As System.Windows.Forms.TabPage
-    Friend WithEvents tabExtractPath As System.Windows.Forms.TabControl
+    Friend WithEvents tcDialogs As System.Windows.Forms.TabControl
     Friend WithEvents tabGeneral As System.Windows.Forms.TabPage
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents chkPromptShowSFXIcon As System.Windows.Forms.CheckBox
@@ -1715,7 +1715,7 @@ Partial Class frmMain
     Friend WithEvents imgBegin As System.Windows.Forms.PictureBox
     Friend WithEvents chkBegin As System.Windows.Forms.CheckBox
     Friend WithEvents txtBegin As System.Windows.Forms.TextBox
-    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents tabExtractPath As System.Windows.Forms.TabPage
     Friend WithEvents imgDialogIcon2 As System.Windows.Forms.PictureBox
     Friend WithEvents lblExtractPathText1 As System.Windows.Forms.Label
     Friend WithEvents lblInstallPath As System.Windows.Forms.Label

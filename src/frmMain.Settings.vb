@@ -379,7 +379,7 @@ Partial Public Class frmMain
 		txtCancel.Enabled = chkCancel.Checked
 	End Sub
 
-	Private Sub chkFinish_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFinishMessage.CheckedChanged
+	Private Sub chkFinishMessage_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFinishMessage.CheckedChanged
 		txtFinishMessage.Enabled = chkFinishMessage.Checked
 	End Sub
 
@@ -576,7 +576,7 @@ Partial Public Class frmMain
 		lblTitle5.Text = txtTitle.Text
 	End Sub
 
-	Private Sub chkSilent_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowProgress.CheckedChanged
+	Private Sub chkShowProgress_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkShowProgress.CheckedChanged
 		' The progress window options are editable only while progress is shown.
 		txtExtractCancelText.Enabled = chkShowProgress.Checked
 		txtExtractDialogText.Enabled = chkShowProgress.Checked

@@ -91,8 +91,8 @@ Public Class frmRun
     End Sub
 
     Private Sub cmVar_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles cmVar.Opening
-        Dim tb As ContextMenuStrip = CType(sender, ContextMenuStrip)
-        ParentTextBox = CType(tb.SourceControl, TextBox)
+        Dim cms As ContextMenuStrip = CType(sender, ContextMenuStrip)
+        ParentTextBox = CType(cms.SourceControl, TextBox)
     End Sub
 
 End Class

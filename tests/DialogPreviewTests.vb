@@ -4,7 +4,7 @@ Public Class DialogPreviewTests
     ''' <summary>A control is Visible only while its tab page is shown, so its tab is chosen first.</summary>
     Private Function IsShown(ByVal picture As Control) As Boolean
         Main.tcMain.SelectedTab = Main.tabDialogs
-        Main.tabExtractPath.SelectedTab = CType(picture.Parent, TabPage)
+        Main.tcDialogs.SelectedTab = CType(picture.Parent, TabPage)
         Application.DoEvents()
         Return picture.Visible
     End Function

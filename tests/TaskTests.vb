@@ -140,7 +140,7 @@ Public Class TaskTests
 
         ' The variables menu of a text box puts its variable in place of the selection.
         Main.tcMain.SelectedTab = Main.tabDialogs
-        Main.tabExtractPath.SelectedTab = Main.tabGeneral
+        Main.tcDialogs.SelectedTab = Main.tabGeneral
         Main.txtInstallPath.Text = "C:\x\y"
         Main.txtInstallPath.Select(3, 1)
         ' A right-click reaches the box as WM_CONTEXTMENU, at screen point (-1, -1) here.
