@@ -143,7 +143,6 @@ Partial Public Class frmMain
 		Dim Xml As New XmlDocument
 		Dim item As ListViewItem
 		Dim config As XmlNode
-		Dim f As String = ""
 
 		' With no resolver, external DTDs and entities named in the file are not fetched while
 		' loading.
@@ -300,7 +299,6 @@ Partial Public Class frmMain
 
 
 	Public Sub getIcons()
-		Dim First As Boolean = True
 		' Every .ico in the top level of folder_resources is listed, and the default icon is
 		' selected afterwards.
 		For Each f As String In My.Computer.FileSystem.GetFiles(folder_resources, FileIO.SearchOption.SearchTopLevelOnly, "*.ico")
@@ -421,7 +419,7 @@ Partial Public Class frmMain
 			frmShortcut.Font = dlgGUIFont.Font
 			' SaveSetting writes to the current user's VB program settings in the registry under
 			' this application name.
-			SaveSetting("7_ZIP_SFX_Maker", "Config", "GUIFontName", Me.Font.FontFamily.Name.ToString)
+			SaveSetting("7_ZIP_SFX_Maker", "Config", "GUIFontName", Me.Font.FontFamily.Name)
 			SaveSetting("7_ZIP_SFX_Maker", "Config", "GUIFontSize", Me.Font.SizeInPoints.ToString)
 		End If
 	End Sub
@@ -455,7 +453,7 @@ Partial Public Class frmMain
 
 	Private Sub lvTasks_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvTasks.DragDrop
 		Dim ItemAt As ListViewItem
-		Dim SelItems As Integer
+		Dim DragItemIndex As Integer
 		Dim lv As ListView
 
 		lv = CType(sender, ListView)
@@ -465,12 +463,12 @@ Partial Public Class frmMain
 		Dim p As Point = lv.PointToClient(New Point(e.X, e.Y))
 		ItemAt = lv.GetItemAt(p.X, p.Y)
 
-		SelItems = 0
+		DragItemIndex = 0
 		If Not ItemAt Is Nothing Then
 			' Dropping below the last item targets the end of the list.
-			SelItems = ItemAt.Index
+			DragItemIndex = ItemAt.Index
 		Else
-			SelItems = lv.Items.Count
+			DragItemIndex = lv.Items.Count
 		End If
 
 		' The selection is copied first because removing items during the move changes
@@ -479,8 +477,6 @@ Partial Public Class frmMain
 		For i As Integer = 0 To lv.SelectedItems.Count - 1
 			SItems(i) = lv.SelectedItems(i)
 		Next
-
-		Dim DragItemIndex As Integer = SelItems
 
 		For i As Integer = 0 To lv.SelectedItems.Count - 1
 			Dim DragItem As ListViewItem = SItems(i)
@@ -507,9 +503,6 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub lvTasks_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvTasks.DragEnter
-		Dim lv As ListView
-		lv = CType(sender, ListView)
-
 		For i As Integer = 0 To e.Data.GetFormats.Length - 1
 			' Only the ListView selection passed by lvTasks_ItemDrag is accepted. Any other data
 			' keeps the default effect of None.

@@ -38,7 +38,7 @@ Public Class frmShortcut
                 Case "T"
                     optStartup.Checked = True
             End Select
-            If CStr(field(0)).Contains("u") Then
+            If field(0).Contains("u") Then
                 optUsersAll.Checked = True
             Else
                 optUsersCurrent.Checked = True

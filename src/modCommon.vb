@@ -126,7 +126,6 @@ Module modCommon
             ' just a number, duration in seconds.
             Dim TimespanTotalSeconds As Double
             If Double.TryParse(TimeString, TimespanTotalSeconds) Then
-                Dim TotalMilliseconds As Long = Floor(TimespanTotalSeconds * 1000)
                 getMillisFromString = Floor(TimespanTotalSeconds * 1000)
             End If
         End If
@@ -404,17 +403,17 @@ Module modCommon
                 Case 0 To KB
                     X = size.ToString() + " bytes"
                 Case KB To 100 * KB
-                    X = (size / 1024).ToString("#,###.#") + " KB"
+                    X = (size / KB).ToString("#,###.#") + " KB"
                 Case 100 * KB To MB
-                    X = (size / 1024).ToString("#,###") + " KB"
+                    X = (size / KB).ToString("#,###") + " KB"
                 Case MB To 100 * MB
-                    X = (size / 1048576).ToString("#,###.##") + " MB"
+                    X = (size / MB).ToString("#,###.##") + " MB"
                 Case 100 * MB To GB
-                    X = (size / 1048576).ToString("#,###") + " MB"
+                    X = (size / MB).ToString("#,###") + " MB"
                 Case GB To 100 * GB
-                    X = (size / 1073741824).ToString("#,###.##") + " GB"
+                    X = (size / GB).ToString("#,###.##") + " GB"
                 Case Else
-                    X = (size / 1073741824).ToString("#,###.##") + " GB"
+                    X = (size / GB).ToString("#,###.##") + " GB"
             End Select
             Return X
         End If
@@ -713,7 +712,7 @@ Module modCommon
             OpenProcessToken(processHandle, TOKEN_ADJUST_PRIVILEGES Or TOKEN_QUERY, tokenHandle)
             Dim newPrivs As TokenPrivileges
             newPrivs.PrivilegeCount = 1
-            newPrivs.Luid = CLng(0)
+            newPrivs.Luid = 0
             newPrivs.Attributes = SE_PRIVILEGE_ENABLED
             ' Nothing as the system name means the local machine.
             LookupPrivilegeValueA(Nothing, SE_SHUTDOWN_NAME, newPrivs.Luid)

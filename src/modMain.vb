@@ -81,7 +81,6 @@ Module modMain
     End Sub
 
     Private Sub Copy_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim CopyBtn As ToolStripItem = CType(sender, ToolStripItem)
         ' Clipboard.SetText throws on an empty string, so a copy with no selection does nothing.
         If ParentTextBox.SelectedText <> "" Then
             My.Computer.Clipboard.SetText(ParentTextBox.SelectedText)
@@ -92,9 +91,6 @@ Module modMain
     ''' Same as VarInsert_Click, but inserts the clipboard text instead of the Tag.
     ''' </summary>
     Private Sub Paste_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ClickedItem As ToolStripItem = CType(sender, ToolStripItem)
-        Dim StringToInsert As String = CStr(ClickedItem.Tag)
-
         Dim InsertIndex As Integer
         InsertIndex = ParentTextBox.SelectionStart
         ParentTextBox.Text = ParentTextBox.Text.Remove(InsertIndex, ParentTextBox.SelectionLength)
@@ -108,7 +104,7 @@ Module modMain
     ''' </summary>
     Public Function GetLangString(ByVal StringID As String) As String
         Dim ReturnString As String = ""
-        If LangDict.TryGetValue(CStr(StringID), ReturnString) Then
+        If LangDict.TryGetValue(StringID, ReturnString) Then
             Return ReturnString
         Else
             Return ""
@@ -121,7 +117,7 @@ Module modMain
     ''' </summary>
     Public Sub AppendString(ByVal StringID As String, ByRef ctrl As Control)
         Dim AddString As String = ""
-        If LangDict.TryGetValue(CStr(StringID), AddString) Then
+        If LangDict.TryGetValue(StringID, AddString) Then
 
             ctrl.Text += AddString + vbNewLine
 
