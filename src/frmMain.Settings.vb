@@ -441,7 +441,7 @@ Partial Public Class frmMain
 		Dim newLang As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
 		Dim strLang As String
 		strLang = CStr(newLang.Tag)
-		' Only the chosen language stays checked. Its Tag carries the language code passed to
+		' Only the chosen language stays checked. Its Tag carries the language file path passed to
 		' LoadLang and saved.
 		For Each l As ToolStripMenuItem In tsLang.DropDownItems
 			l.Checked = False
